@@ -93,6 +93,7 @@ Public Class Form1
             ElseIf o = "pow" Then
                 s1 = tb1.Text
                 s1 = Val(s1)
+                o1 = o
                 s = ""
             End If
         Else
