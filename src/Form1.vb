@@ -124,6 +124,8 @@ Public Class Form1
             s1 = Val(s1)
             s = Val(s)
             s1 = s1 ^ s
+        Else
+            s1 = tb1.Text
         End If
         tb1.Text = s1
         s = ""
@@ -292,6 +294,7 @@ Public Class Form1
         On Error Resume Next
         s = ""
         s1 = ""
+        c = 0
         Char1.Speak("Clear Value")
         ' With s empty, the next digit replaces this 0 and is not added after it.
         tb1.Text = 0
@@ -331,8 +334,8 @@ Public Class Form1
 
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         On Error Resume Next
-        ' Adds only the number currently being typed (s) to memory.
-        mv = Val(mv) + Val(s)
+        ' Adds the number on the display to memory.
+        mv = Val(mv) + Val(tb1.Text)
         ' Str puts a leading space before non-negative numbers, so 5 is stored as " 5".
         mv = Str(mv)
         s = ""

@@ -90,6 +90,8 @@ Public Class Form1Tests
         Assert.Equal("0", f.tb1.Text)
         Press(f.Button3)
         Assert.Equal("3", f.tb1.Text)
+        Press(f.Button2, f.Button13, f.Button19, f.Button5, f.Button11, f.Button3, f.Button17)
+        Assert.Equal("8", f.tb1.Text)
     End Sub
 
     <Fact>
@@ -111,6 +113,8 @@ Public Class Form1Tests
         Press(f.Button20, f.Button22)
         Assert.Equal("", f.tb2.Text)
         Assert.Equal("No Memory Value", f.tb1.Text)
+        Press(f.Button2, f.Button11, f.Button3, f.Button17, f.Button23, f.Button22)
+        Assert.Equal(" 5", f.tb1.Text)
     End Sub
 
     <Fact>
