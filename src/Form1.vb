@@ -12,7 +12,7 @@ Public Class Form1
 	End Sub
 
     Public Shared Sub Main()
-        Application.Run((New Form1))
+        Application.Run(New Form1)
     End Sub
 
     Public WithEvents ac As AgentObjects.Agent
@@ -53,8 +53,8 @@ Public Class Form1
         ac.Characters(Charid).Balloon.Style = 18415631
         chload = True
         ' Places the character 10 pixels inside the top left corner of Panel1, in screen
-        ' coordinates. MoveTo takes Short values.
-        Char1.MoveTo(CShort(Panel1.RectangleToScreen(Panel1.DisplayRectangle).Left + 10), CShort(Panel1.RectangleToScreen(Panel1.DisplayRectangle).Top + 10))
+        ' coordinates.
+        Char1.MoveTo(Panel1.RectangleToScreen(Panel1.DisplayRectangle).Left + 10, Panel1.RectangleToScreen(Panel1.DisplayRectangle).Top + 10)
         Char1.Show()
         ' alu = 1 marks the agent as shown. CheckBox1 reads this flag to toggle the agent.
         alu = 1
@@ -91,8 +91,7 @@ Public Class Form1
                 o1 = o
                 s = ""
             ElseIf o = "pow" Then
-                s1 = tb1.Text
-                s1 = Val(s1)
+                s1 = Val(tb1.Text)
                 o1 = o
                 s = ""
             End If
@@ -121,9 +120,7 @@ Public Class Form1
         ElseIf o = "mod" Then
             s1 = Val(s1) Mod Val(s)
         ElseIf o = "pow" Then
-            s1 = Val(s1)
-            s = Val(s)
-            s1 = s1 ^ s
+            s1 = Val(s1) ^ Val(s)
         Else
             s1 = tb1.Text
         End If
@@ -147,9 +144,7 @@ Public Class Form1
         ElseIf o1 = "mod" Then
             s1 = Val(s1) Mod Val(s)
         ElseIf o1 = "pow" Then
-            s1 = Val(s1)
-            s = Val(s)
-            s1 = s1 ^ s
+            s1 = Val(s1) ^ Val(s)
         End If
         o1 = o
         tb1.Text = s1
@@ -274,12 +269,10 @@ Public Class Form1
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         On Error Resume Next
-        Dim ch As String
         If Not tb1.Text = "" Then
             ' Flips a leading minus on the display. s is set too, so later digits are added to the
             ' signed number.
-            ch = tb1.Text(0)
-            If ch = "-" Then
+            If tb1.Text(0) = "-" Then
                 s = tb1.Text.Substring(1)
                 tb1.Text = s
             Else
@@ -350,9 +343,8 @@ Public Class Form1
         ' The unary keys work on the display and set s from it, so a digit typed next is added
         ' after the result.
         s = tb1.Text
-        Dim num As Object = Val(s)
         ' Math.Round on a Double rounds halves to the even number: 2.5 gives 2 and 3.5 gives 4.
-        tb1.Text = Math.Round(num)
+        tb1.Text = Math.Round(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -361,8 +353,7 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Change to Lesser Integer")
         s = tb1.Text
-        Dim num As Object = Val(s)
-        tb1.Text = Math.Floor(num)
+        tb1.Text = Math.Floor(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -371,8 +362,7 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Change to Higher Integer")
         s = tb1.Text
-        Dim num As Object = Val(s)
-        tb1.Text = Math.Ceiling(num)
+        tb1.Text = Math.Ceiling(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -382,8 +372,7 @@ Public Class Form1
         Char1.Speak("Square")
         s = tb1.Text
         ' Late binding turns both strings into Double before multiplying, so "3" * "3" gives 9.
-        Dim num As Object = Val(s * s)
-        tb1.Text = num
+        tb1.Text = Val(s * s)
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -392,8 +381,7 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Square Root")
         s = tb1.Text
-        Dim num As Object = Val(s)
-        tb1.Text = Math.Sqrt(num)
+        tb1.Text = Math.Sqrt(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -402,8 +390,7 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Cube")
         s = tb1.Text
-        Dim num As Object = Val(s * s * s)
-        tb1.Text = num
+        tb1.Text = Val(s * s * s)
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
 
@@ -420,9 +407,8 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Cos Sign")
         s = tb1.Text
-        Dim num As Object = Val(s)
         ' Math.Cos, Sin and Tan take radians, so 180 is not read as half a turn.
-        tb1.Text = Math.Cos(num)
+        tb1.Text = Math.Cos(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -431,9 +417,8 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Log Sign")
         s = tb1.Text
-        Dim num As Object = Val(s)
         ' Natural logarithm. 0 gives -Infinity and negative input gives NaN.
-        tb1.Text = Math.Log(num)
+        tb1.Text = Math.Log(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -442,8 +427,7 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Sin Sign")
         s = tb1.Text
-        Dim num As Object = Val(s)
-        tb1.Text = Math.Sin(num)
+        tb1.Text = Math.Sin(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
@@ -452,8 +436,7 @@ Public Class Form1
         On Error Resume Next
         Char1.Speak("Tan Sign")
         s = tb1.Text
-        Dim num As Object = Val(s)
-        tb1.Text = Math.Tan(num)
+        tb1.Text = Math.Tan(Val(s))
         s = tb1.Text
         Char1.Speak("\Spd=90\" + tb1.Text)
     End Sub
