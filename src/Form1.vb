@@ -26,7 +26,7 @@ Public Class Form1
     Public o1 As Object
     Public mv As Object
     Public c = 0
-    Dim alu As Object
+    Dim agentShown As Object
     Public fo2 As New Form2
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
@@ -56,8 +56,8 @@ Public Class Form1
         ' coordinates.
         Char1.MoveTo(Panel1.RectangleToScreen(Panel1.DisplayRectangle).Left + 10, Panel1.RectangleToScreen(Panel1.DisplayRectangle).Top + 10)
         Char1.Show()
-        ' alu = 1 marks the agent as shown. CheckBox1 reads this flag to toggle the agent.
-        alu = 1
+        ' agentShown = 1 marks the agent as shown. CheckBox1 reads this flag to toggle the agent.
+        agentShown = 1
     End Function
 
     ''' <summary>
@@ -460,12 +460,12 @@ Public Class Form1
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         On Error Resume Next
-        If alu = 0 Then
+        If agentShown = 0 Then
             agentload()
         Else
             Char1.Stop()
             Char1.Hide()
-            alu = 0
+            agentShown = 0
         End If
     End Sub
 
